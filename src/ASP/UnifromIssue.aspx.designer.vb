@@ -8,6 +8,7 @@ Imports System.Web.UI.WebControls
 Namespace ASP
     Public Class laundry_unifromissue_aspx
         Inherits Global.Laundry_UnifromIssue
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
         Private Shared __stringResource As Object
@@ -1032,7 +1033,7 @@ Namespace ASP
             panel.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf Me.__BuildControl__control22))
             panel.ID = "updPanel1"
             panel.UpdateMode = UpdatePanelUpdateMode.Conditional
-            CType(panel, IAttributeAccessor).SetAttribute("style", "width: 100%; height: 99%;")
+            If TypeOf CObj(panel) Is IAttributeAccessor Then CType(CObj(panel), IAttributeAccessor).SetAttribute("style", "width: 100%; height: 99%;")
             Return panel
         End Function
 
@@ -1141,7 +1142,7 @@ Namespace ASP
             UpdatePanel1 = panel
             panel.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf Me.__BuildControl__control8))
             panel.ID = "UpdatePanel1"
-            CType(panel, IAttributeAccessor).SetAttribute("style", "width:100%")
+            If TypeOf CObj(panel) Is IAttributeAccessor Then CType(CObj(panel), IAttributeAccessor).SetAttribute("style", "width:100%")
             Me.__BuildControl__control51(panel.Triggers)
             Return panel
         End Function
