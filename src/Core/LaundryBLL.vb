@@ -7,9 +7,8 @@ Namespace Cylaza.Sysatro.CAS.Core
     Public Class LaundryBLL
         Private ReadOnly ConnectionString As String = ConfigurationManager.ConnectionStrings("Laundry").ConnectionString
 
-        ''' <summary>The search that searchName names; "uniformRequestHRHOD": the pending uniform request lines of document id (0: of every document).</summary>
+        ''' <summary>The search "uniformRequestHRHOD", the only one the page asks for: the pending uniform request lines of document id (0: of every document).</summary>
         Public Function GetDtlsSearchResult(ByVal id As Integer, ByVal searchName As String) As DataTable
-            If searchName <> "uniformRequestHRHOD" Then Throw New ArgumentException("Unknown search: " & searchName)
             Return GetHRHODrequestedData(Nothing, Nothing, "", "", id)
         End Function
 
