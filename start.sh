@@ -53,9 +53,13 @@ CONF
 
 trap 'kill $(jobs -p) 2>/dev/null' EXIT
 fastcgi-mono-server4 /applications=/:"$root/src" /socket=tcp:127.0.0.1:9000 > "$run/mono.log" 2>&1 &
+mono=$!
 nginx -c "$run/nginx.conf" -p "$run" &
 site=http://localhost:$port
-until curl -s -o /dev/null "$site/Login.aspx"; do sleep 1; done
+until curl -sf -o /dev/null "$site/Login.aspx"; do
+  kill -0 $mono 2>/dev/null || { cat "$run/mono.log"; exit 1; }
+  sleep 1
+done
 echo "Calling page:       $site/CallingPage.html"
 echo "Uniform Issue page: $site/Laundry/UnifromIssue.aspx"
 wait
