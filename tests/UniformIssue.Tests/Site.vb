@@ -18,7 +18,7 @@ Public Class Site
         Return Send(path, Nothing)
     End Function
 
-    ''' <summary>Posts the form back as the browser does when button is pressed, with the fields that values changes.</summary>
+    ''' <summary>Posts the form back as the browser does when button is pressed; values: field names and their new values, in pairs.</summary>
     Public Function PostBack(ByVal page As WebPage, ByVal button As String, ParamArray values As String()) As WebPage
         Dim form As New Dictionary(Of String, String)(page.Fields)
         If button = "cmdCancel" OrElse button = "cmdClose" Then form("__EVENTTARGET") = button Else form(button) = button
