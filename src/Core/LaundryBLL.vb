@@ -12,7 +12,8 @@ Namespace Cylaza.Sysatro.CAS.Core
             Return GetHRHODrequestedData(Nothing, Nothing, "", "", id)
         End Function
 
-        ''' <summary>The uniform request lines that are requested more than issued, narrowed by each filter that is set.</summary>
+        ''' <summary>The uniform request lines that are requested more than issued, narrowed by each filter that is set;
+        ''' the requester and the employee by code, or by their name or a part of it, case ignored.</summary>
         Public Function GetHRHODrequestedData(ByVal FRMdate As DateTime, ByVal TOdate As DateTime, ByVal RequestedCode As String, ByVal EMPcode As String, ByVal docno As Integer) As DataTable
             Dim command As New OdbcCommand
             Dim sql As String = "SELECT l.serial AS ""Serial"", r.doc_no AS ""SLno"", q.emp_name AS ""HRHODname"", q.emp_code AS ""HRHODcode"", " & _
@@ -30,12 +31,14 @@ Namespace Cylaza.Sysatro.CAS.Core
                 command.Parameters.AddWithValue("TOdate", TOdate.Date)
             End If
             If RequestedCode <> "" Then
-                sql &= " AND r.requested_by = ?"
+                sql &= " AND (r.requested_by = ? OR strpos(lower(q.emp_name), lower(?)) > 0)"
                 command.Parameters.AddWithValue("RequestedCode", RequestedCode)
+                command.Parameters.AddWithValue("RequestedName", RequestedCode)
             End If
             If EMPcode <> "" Then
-                sql &= " AND l.emp_code = ?"
+                sql &= " AND (l.emp_code = ? OR strpos(lower(e.emp_name), lower(?)) > 0)"
                 command.Parameters.AddWithValue("EMPcode", EMPcode)
+                command.Parameters.AddWithValue("EMPname", EMPcode)
             End If
             If docno > 0 Then
                 sql &= " AND r.doc_no = ?"

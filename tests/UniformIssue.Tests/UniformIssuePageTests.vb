@@ -37,12 +37,18 @@ Public Class UniformIssuePageTests
 
         Dim byDates As WebPage = visitor.PostBack(page, "btnSearch", "txtFRMdate", "05/03/2031", "txtTOdate", "15/03/2031")
         Dim byRequester As WebPage = visitor.PostBack(page, "btnSearch", "txtRequestedBy", "TH2")
+        Dim byRequesterName As WebPage = visitor.PostBack(page, "btnSearch", "txtRequestedBy", "requester th2")
+        Dim byRequesterNamePart As WebPage = visitor.PostBack(page, "btnSearch", "txtRequestedBy", "QUESTER TH2")
         Dim byEmployee As WebPage = visitor.PostBack(page, "btnSearch", "txtEmployee", "TE1")
+        Dim byEmployeeName As WebPage = visitor.PostBack(page, "btnSearch", "txtEmployee", "Employee TE1")
         Dim byDocNo As WebPage = visitor.PostBack(page, "btnSearch", "txtDocNo", "9113")
 
         Assert.Equal({"9112/TE2/TI1", "9112/TE1/TI2"}, byDates.LinesOf(9111, 9112, 9113))
         Assert.Equal({"9112/TE2/TI1", "9112/TE1/TI2", "9113/TE2/TI2"}, byRequester.LinesOf(9111, 9112, 9113))
+        Assert.Equal(byRequester.LinesOf(9111, 9112, 9113), byRequesterName.LinesOf(9111, 9112, 9113))
+        Assert.Equal(byRequester.LinesOf(9111, 9112, 9113), byRequesterNamePart.LinesOf(9111, 9112, 9113))
         Assert.Equal({"9111/TE1/TI1", "9112/TE1/TI2"}, byEmployee.LinesOf(9111, 9112, 9113))
+        Assert.Equal(byEmployee.LinesOf(9111, 9112, 9113), byEmployeeName.LinesOf(9111, 9112, 9113))
         Assert.Equal({"9113/TE2/TI2"}, byDocNo.Lines.Keys)
     End Sub
 
