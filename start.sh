@@ -21,6 +21,7 @@ PGPASSWORD=laundry PGOPTIONS='-c client_min_messages=warning' psql -q -h localho
 
 cat > "$run/nginx.conf" <<CONF
 daemon off;
+user $(id -un) $(id -gn);
 pid $run/nginx.pid;
 error_log $run/nginx-error.log;
 events {}
