@@ -70,6 +70,7 @@ Public Class Laundry_UnifromIssue
             End If
             rptItemSelection.DataBind()
         Catch ex As Exception
+            RunScript("ShowError('Error','" & HttpUtility.JavaScriptStringEncode(ex.Message) & "');")
             Dim GenFun As New GenFunction
             GenFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , " & _
                                                 "Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex)
@@ -250,7 +251,7 @@ Public Class Laundry_UnifromIssue
             End If
         Catch ex As Exception
 
-            RunScript("ShowError('Error','" & ex.Message & "');")
+            RunScript("ShowError('Error','" & HttpUtility.JavaScriptStringEncode(ex.Message) & "');")
 
             Dim GenFun As New GenFunction
 
